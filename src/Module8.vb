@@ -10,7 +10,7 @@ Module Module8
         Randomize()
 
         For x As Integer = 0 To 4
-            num = Int(31) * Rnd() + 20
+            num = Int(31 * Rnd()) + 20
             multi = 1
             ' Runs multi from 1 through 10 and stops once it reaches 11.
             Do
