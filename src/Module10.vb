@@ -18,7 +18,7 @@ Module Module10
         If opt = 4 Then Exit Sub
 
         Console.WriteLine()
-        Console.Write("Ingrese número en base 2 a convertir: ") : x = Console.ReadLine()
+        Console.Write("Ingrese número en base 10 a convertir: ") : x = Console.ReadLine()
         Console.Clear()
 
         Select Case opt
