@@ -44,10 +44,10 @@ Module Module10
             Case 2
                 Console.WriteLine("Convirtiendo " & x & " a Octal..")
 
-                x = Oct(x)
+                r = Oct(x)
 
                 Console.WriteLine()
-                Console.WriteLine("Respuesta: " & x)
+                Console.WriteLine("Respuesta: " & r)
 
             Case 3
                 Console.WriteLine("Convirtiendo " & x & " a Hexadecimal..")

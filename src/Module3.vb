@@ -15,13 +15,13 @@ Module Module3
 
         Console.WriteLine()
 
-        ' Comparisons are strict, so a branch runs only when one value exceeds both others; any
-        ' tie for the top reaches the last message.
-        If x > y And x > z Then
+        ' Each branch is strict against one value and allows a tie with the other, so a tie for
+        ' the top still prints the largest; only three equal values reach the last message.
+        If x > y And x >= z Then
             Console.Write("El numero mayor es: " & x)
-        ElseIf y > z And y > x Then
+        ElseIf y > z And y >= x Then
             Console.Write("El numero mayor es: " & y)
-        ElseIf z > x And z > y Then
+        ElseIf z > x And z >= y Then
             Console.Write("El numero mayor es: " & z)
         Else
             Console.Write("Los numeros son iguales")

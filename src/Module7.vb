@@ -29,7 +29,7 @@ Module Module7
 
             If prom >= 6 Then
                 aprobados += 1
-            ElseIf prom >= 5 And prom <= 5.99 Then
+            ElseIf prom >= 5 And prom < 6 Then
                 complementarios += 1
             ElseIf prom < 5 Then
                 reprobados += 1

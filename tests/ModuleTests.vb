@@ -39,7 +39,8 @@ Public Class ModuleTests
     <InlineData("9", "3", "5", "El numero mayor es: 9")>
     <InlineData("3", "9", "5", "El numero mayor es: 9")>
     <InlineData("3", "5", "9", "El numero mayor es: 9")>
-    <InlineData("7", "7", "2", "Los numeros son iguales")>
+    <InlineData("7", "7", "2", "El numero mayor es: 7")>
+    <InlineData("7", "7", "7", "Los numeros son iguales")>
     Public Sub Module3_PrintsTheLargest(x As String, y As String, z As String, expected As String)
         Assert.EndsWith(expected, Run(AddressOf Module3.Main, x, y, z))
     End Sub
