@@ -2,7 +2,7 @@ Module Module4
 
     Sub Main()
         Dim x As Integer
-        Dim suma_divisores As Integer = 0
+        Dim cant_divisores As Integer = 0
 
         Console.Write("Ingrese un número: ")
         x = Console.ReadLine()
@@ -11,11 +11,11 @@ Module Module4
         ' not prime.
         For i As Integer = 1 To x
             If x Mod i = 0 Then
-                suma_divisores += 1
+                cant_divisores += 1
             End If
         Next
 
-        If suma_divisores = 2 Then
+        If cant_divisores = 2 Then
             Console.Write("El número es primo!")
         Else
             Console.Write("El número no es primo...")
