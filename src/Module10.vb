@@ -1,7 +1,7 @@
 Module Module10
 
     Sub Main()
-        Dim i, x, opt As Integer
+        Dim x, opt As Integer
         Dim res, r As String
 
         Console.WriteLine("Conversor Decimal a otras bases numéricas v2.0")
